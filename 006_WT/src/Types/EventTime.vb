@@ -1,0 +1,21 @@
+Namespace Types
+Public Class EventTime
+	Public EventName As String
+	Public TargetTime As Date
+	Public ElapsedTime As Date
+	Public Enum [Event] As Integer
+		TargetTime
+		ElapsedTime
+	End Enum : Public WaitFor As [Event]
+	Public Function GetDescription() As String
+		Select Case Me.WaitFor
+			Case [Event].TargetTime
+				Return "The date && time is " & Me.TargetTime.ToString
+			Case [Event].ElapsedTime
+				' Only the time of day is shown, so any date part is dropped.
+				Return Me.ElapsedTime.ToLongTimeString & " has elapsed"
+		End Select
+		Return "Unknown"
+	End Function
+End Class
+End Namespace
