@@ -252,7 +252,6 @@ Partial Class Main
         'cmdSettings
         '
         Me.cmdSettings.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.cmdSettings.Enabled = False
         Me.cmdSettings.Image = Global.SnoopFS.Forms.My.Resources.Resources.gear
         Me.cmdSettings.Location = New System.Drawing.Point(-1, 218)
         Me.cmdSettings.Name = "cmdSettings"

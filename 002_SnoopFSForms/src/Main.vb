@@ -74,6 +74,8 @@ Public Class Main
 
         'Tidy up and exit
         Core.Engine.Stop()
+        ' Under Mono a tray icon still shown at exit hangs the process while it shuts down.
+        NotifyIcon.Visible = False
         Common.Forms.Main = Nothing
 
     End Sub
