@@ -19,18 +19,6 @@ Public Class LiveTabsTests
         Return main
     End Function
 
-    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean))
-        Dim watch As Stopwatch = Stopwatch.StartNew()
-        Do Until done() OrElse watch.ElapsedMilliseconds > 5000
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-    End Sub
-
-    Private Shared Sub Raise(ByVal target As Control, ByVal handler As String, ParamArray args() As Object)
-        GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
-    End Sub
-
     Private Shared Function Mouse(ByVal button As MouseButtons, ByVal x As Integer, ByVal y As Integer) As MouseEventArgs
         Return New MouseEventArgs(button, 1, x, y, 0)
     End Function
@@ -119,9 +107,7 @@ Public Class LiveTabsTests
 
     <Fact>
     Public Sub AboutAsksAndYesHandsTheAddressToTheBrowser()
-        Dim log As String = IO.Path.GetTempFileName()
-        Environment.SetEnvironmentVariable("BROWSER_LOG", log)
-        Environment.SetEnvironmentVariable("BROWSER", IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/browser/browser.sh")))
+        Dim log As String = BrowserLog()
         Dim main As Forms.Main = Open()
         Try
             Using answers As New DialogAnswerer(DialogResult.Yes)

@@ -27,15 +27,6 @@ Public Class SnoopFSTests
         Directory.Delete(Folder, True)
     End Sub
 
-    Private Shared Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal ms As Integer = 5000) As Boolean
-        Dim watch As Stopwatch = Stopwatch.StartNew()
-        Do Until condition() OrElse watch.ElapsedMilliseconds > ms
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Return condition()
-    End Function
-
     Private Function Row(ByVal name As String) As ListViewItem
         Return Window.lvwHistory.Items.Cast(Of ListViewItem).FirstOrDefault(Function(i) i.SubItems(1).Text.EndsWith(name))
     End Function
@@ -56,10 +47,6 @@ Public Class SnoopFSTests
         WaitFor(Function() False, 300)
         Return Row(name) Is Nothing
     End Function
-
-    Private Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
-        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
-    End Sub
 
     <Fact>
     Public Sub StartListsTheReadyDrivesCheckedAndLogsOneThatCantBeWatched()
@@ -205,9 +192,7 @@ Public Class SnoopFSTests
             Assert.True(settings.IsDisposed)
         End Using
 
-        Dim log As String = Path.Combine(Folder, "browser.log")
-        Environment.SetEnvironmentVariable("BROWSER_LOG", log)
-        Environment.SetEnvironmentVariable("BROWSER", Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/browser/browser.sh")))
+        Dim log As String = BrowserLog()
         Using about As New About
             about.Show()
             Dim colour As Color = about.graTop.LeftColor

@@ -72,14 +72,9 @@ Public Class NetworkTests
 
     <Fact>
     Public Sub LaunchBrowserHandsTheAddressToTheBrowser()
-        Dim log As String = IO.Path.GetTempFileName()
-        Environment.SetEnvironmentVariable("BROWSER_LOG", log)
-        Environment.SetEnvironmentVariable("BROWSER", IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/browser/browser.sh")))
+        Dim log As String = BrowserLog()
         VellaZa.Network.Common.LaunchBrowser("http://www.vendor.example/?id=donation", "")
-        Dim waited As Integer = 0
-        Do While IO.File.ReadAllText(log).Length = 0 AndAlso waited < 5000
-            Threading.Thread.Sleep(50) : waited += 50
-        Loop
+        WaitFor(Function() IO.File.ReadAllText(log).Length > 0)
         Assert.Equal("http://www.vendor.example/?id=donation", IO.File.ReadAllText(log).Trim())
     End Sub
 
