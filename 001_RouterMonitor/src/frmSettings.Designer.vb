@@ -60,7 +60,6 @@ Partial Class frmSettings
         'cmdTest
         '
         Me.cmdTest.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.cmdTest.Enabled = False
         Me.cmdTest.Location = New System.Drawing.Point(12, 307)
         Me.cmdTest.Name = "cmdTest"
         Me.cmdTest.Size = New System.Drawing.Size(75, 23)
