@@ -174,7 +174,7 @@ Public Class RouterMonitorTests
 
     <Fact>
     Public Sub FiltersHighlightMatchesRaiseOnePopupAtATimeAndInvalidConnectionsCanBeHidden()
-        Settings.Current = New SettingClasses With {.LocalHostFilter = "10.0.0.*", .RemoteHostFilter = "198.51.*", .PortFilter = "443 (*", .PortFilterPopup = True, .HideInvalidConnections = True}
+        PointAt(Loopback.Closed(), New SettingClasses With {.LocalHostFilter = "10.0.0.*", .RemoteHostFilter = "198.51.*", .PortFilter = "443 (*", .PortFilterPopup = True, .HideInvalidConnections = True})
         Main().lvwLog.Items.Clear()
         GUI.AddLogItem("TCP", "10.0.0.2", "203.0.113.5", 80, 0)
         GUI.AddLogItem("TCP", "10.1.0.2", "198.51.100.7", 80, 0)
@@ -183,8 +183,7 @@ Public Class RouterMonitorTests
         GUI.AddLogItem("TCP", "10.1.0.2", "203.0.113.5", 22, 0)
         GUI.AddLogItem("TCP", "10.0.0.2", "0.0.0.0", 80, 0)
         GUI.AddLogItem("UDP", "10.0.0.2", "203.0.113.5", 0, 0)
-        Assert.Equal({Color.LightSkyBlue, Color.LightSkyBlue, Color.LightSkyBlue, Color.LightSkyBlue, Color.White}.Select(Function(c) c.ToArgb()),
-                     Main().lvwLog.Items.Cast(Of ListViewItem).Select(Function(i) If(i.BackColor = Color.LightSkyBlue, i.BackColor, Color.White).ToArgb()))
+        Assert.Equal({True, True, True, True, False}, Main().lvwLog.Items.Cast(Of ListViewItem).Select(Function(i) i.BackColor = Color.LightSkyBlue))
         Dim Popup As RouterMonitor.frmPopup = Forms.frmPopup
         Assert.Equal("Port Filter Matched", Popup.labTitle.Text)
         Assert.Contains("Remote: 203.0.113.5", Popup.labBody.Text)
