@@ -8,7 +8,7 @@ Public Module UI
     ''' <summary>
     ''' Pumps the window messages until the condition holds or the time is up; returns the condition.
     ''' </summary>
-    Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal ms As Integer = 5000) As Boolean
+    Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal ms As Integer = 10000) As Boolean
         Dim watch As Stopwatch = Stopwatch.StartNew()
         Do Until condition() OrElse watch.ElapsedMilliseconds > ms
             Application.DoEvents()

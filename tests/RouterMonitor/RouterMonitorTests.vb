@@ -2,16 +2,9 @@ Imports Xunit
 Imports RouterMonitor.Common
 Imports RouterMonitor.Core
 
-<CollectionDefinition("RouterMonitor", DisableParallelization:=True)>
-Public Class RouterMonitorCollection
-End Class
-
 ''' <summary>
-''' The program keeps its state in shared fields and its dialogs are answered wherever they open, so its
-''' tests run one after another and alone. Settings.xml is a temporary file, and the router address
-''' points at loopback before any test runs.
+''' Settings.xml is a temporary file, and the router address points at loopback before any test runs.
 ''' </summary>
-<Collection("RouterMonitor")>
 Public Class RouterMonitorTests
 
     Shared Sub New()
@@ -44,21 +37,6 @@ Public Class RouterMonitorTests
     Private Shared Function Rows() As String()
         Return Main().lvwLog.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToArray()
     End Function
-
-    Private Shared Sub WaitFor(ByVal Done As Func(Of Boolean))
-        Dim Waited As Integer = 0
-        Do Until Done() OrElse Waited > 10000
-            Application.DoEvents()
-            Threading.Thread.Sleep(20) : Waited += 20
-        Loop
-    End Sub
-
-    ''' <summary>
-    ''' Raises a control's event as the user's action would, through its protected On... method.
-    ''' </summary>
-    Private Shared Sub Raise(ByVal Target As Object, ByVal Method As String, ByVal Args As EventArgs)
-        Target.GetType().GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {Args.GetType()}, Nothing).Invoke(Target, {Args})
-    End Sub
 
     Private Shared Sub SetLines(ByVal ParamArray Lines() As String)
         SyncLock NatList.Lines
