@@ -26,7 +26,7 @@ Public Class Action
 
     Private Sub Action_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Runs on every close, including closes not made through Okay.
-        GUI.DisplayAction()
+        WT.Core.GUI.DisplayAction()
         WT.Common.Forms.Action = Nothing
     End Sub
 

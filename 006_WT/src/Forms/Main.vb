@@ -20,6 +20,7 @@ Public Class Main
         labTitle.Parent = graTop
         labBody.Parent = graTop
 
+        WT.Core.GUI.DisplayEvent()
         WT.Core.GUI.DisplayAction()
 
         UserFired = True

@@ -1,8 +1,8 @@
 Namespace Types
 Public Class EventTime
 	Public EventName As String
-	Public TargetTime As Date
-	Public ElapsedTime As Date
+	Public TargetTime As Date = Date.Now
+	Public ElapsedTime As Date = Date.Today.AddHours(1)
 	Public Enum [Event] As Integer
 		TargetTime
 		ElapsedTime
