@@ -1,6 +1,6 @@
 Namespace Types
 Public Class EventTime
-	Public EventName As String
+	Public EventName As String = "Time"
 	Public TargetTime As Date = Date.Now
 	Public ElapsedTime As Date = Date.Today.AddHours(1)
 	Public Enum [Event] As Integer
