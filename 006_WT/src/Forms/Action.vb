@@ -33,6 +33,7 @@ Public Class Action
     Private Sub DisplaySettings()
         If Settings.ActionQuickies.Action = ActionQuickies.enumQuickie.DoNothing Then radQuickies_DoNothing.Checked = True
         If Settings.ActionQuickies.Action = ActionQuickies.enumQuickie.DisplayMessage Then radQuickies_DisplayAMessage.Checked = True
+        If Settings.ActionQuickies.Action = ActionQuickies.enumQuickie.QuitWhenThen Then radQuickies_QuitWhenThen.Checked = True
         txtQuickies_Message.Text = Settings.ActionQuickies.DisplayMessageText
 
         txtExternal_File.Text = Settings.ActionExternal.Filename
