@@ -52,8 +52,15 @@ Public Class WhenThenTests
         Return WaitFor(Function() Not Main.chkEnable.Checked AndAlso Main.lnkEvent.Enabled)
     End Function
 
-    Private Shared Sub Click(ByVal form As Form, ByVal handler As String)
-        form.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {Nothing, Nothing})
+    ''' <summary>
+    ''' Calls the component's protected On... method, as it does when the user acts on it.
+    ''' </summary>
+    Private Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+    End Sub
+
+    Private Shared Sub ClickLink(ByVal link As LinkLabel)
+        Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
     End Sub
 
     Private Shared Function Repository(ByVal path As String) As String
@@ -216,7 +223,7 @@ Public Class WhenThenTests
         Main.ctxSystray_ToggleWindow.PerformClick()
         Assert.False(Main.Visible)
         Assert.Equal("Show Window", Main.ctxSystray_ToggleWindow.Text)
-        Click(Main, "NotifyIcon_MouseDoubleClick")
+        Raise(Main.NotifyIcon, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
         Assert.True(Main.Visible)
         Assert.Equal("Hide Window", Main.ctxSystray_ToggleWindow.Text)
     End Sub
@@ -231,9 +238,9 @@ Public Class WhenThenTests
         Using about As New WT.Forms.About, answers As New DialogAnswerer(),
               service As Process = Process.Start(New ProcessStartInfo("mono", Repository("stubs/VersionService/bin/Debug/net48/VersionService.exe") & " " & port & " whenthen=0.61") With {.UseShellExecute = False, .RedirectStandardOutput = True})
             about.Show()
-            For Each link As String In {"lnkWebsite_LinkClicked", "lnkTimelineWebsite_LinkClicked", "labDonate_Click"}
-                Click(about, link)
-            Next
+            ClickLink(about.lnkWebsite)
+            ClickLink(about.lnkTimelineWebsite)
+            Raise(about.labInformation, "OnClick", EventArgs.Empty)
             Assert.True(WaitFor(Function() File.ReadAllLines(log).Length = 3))
             Assert.Equal({"http://timeline.vendor.example", "http://www.vendor.example", "http://www.vendor.example/?id=donation"}, File.ReadAllLines(log).OrderBy(Function(line) line))
 
@@ -241,7 +248,7 @@ Public Class WhenThenTests
             Try
                 WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port)
                 Assert.StartsWith("Version service on", service.StandardOutput.ReadLine())
-                Click(about, "lnkCheckForUpdate_LinkClicked")
+                ClickLink(about.lnkCheckForUpdate)
             Finally
                 WebRequest.DefaultWebProxy = proxy
                 service.Kill()
