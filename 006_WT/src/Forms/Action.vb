@@ -26,13 +26,14 @@ Public Class Action
 
     Private Sub Action_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Runs on every close, including closes not made through Okay.
-        GUI.DisplayAction()
+        WT.Core.GUI.DisplayAction()
         WT.Common.Forms.Action = Nothing
     End Sub
 
     Private Sub DisplaySettings()
         If Settings.ActionQuickies.Action = ActionQuickies.enumQuickie.DoNothing Then radQuickies_DoNothing.Checked = True
         If Settings.ActionQuickies.Action = ActionQuickies.enumQuickie.DisplayMessage Then radQuickies_DisplayAMessage.Checked = True
+        If Settings.ActionQuickies.Action = ActionQuickies.enumQuickie.QuitWhenThen Then radQuickies_QuitWhenThen.Checked = True
         txtQuickies_Message.Text = Settings.ActionQuickies.DisplayMessageText
 
         txtExternal_File.Text = Settings.ActionExternal.Filename
