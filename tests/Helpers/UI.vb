@@ -34,10 +34,16 @@ Public Module UI
     ''' </summary>
     Public Function BrowserLog() As String
         Dim log As String = IO.Path.GetTempFileName()
-        Dim tests As String = IO.Path.GetDirectoryName(GetType(UI).Assembly.Location)
         Environment.SetEnvironmentVariable("BROWSER_LOG", log)
-        Environment.SetEnvironmentVariable("BROWSER", IO.Path.GetFullPath(IO.Path.Combine(tests, "../../../../stubs/browser/browser.sh")))
+        Environment.SetEnvironmentVariable("BROWSER", Repository("stubs/browser/browser.sh"))
         Return log
+    End Function
+
+    ''' <summary>
+    ''' The full path of a file in the repository, from the tests' build folder.
+    ''' </summary>
+    Public Function Repository(ByVal path As String) As String
+        Return IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(UI).Assembly.Location), "../../../..", path))
     End Function
 
 End Module

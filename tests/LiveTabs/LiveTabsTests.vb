@@ -34,8 +34,10 @@ Public Class LiveTabsTests
             Dim first As Object = list.Items(0)
             ' One process more: the timer's next tick rebuilds the list.
             Using extra As Process = Process.Start("sleep", "30")
+                ' Another process that ended meanwhile may even the count out; ending this one changes it again.
+                If Not WaitFor(Function() list.Items(0) IsNot first, 3000) Then extra.Kill()
                 WaitFor(Function() list.Items(0) IsNot first)
-                extra.Kill()
+                If Not extra.HasExited Then extra.Kill()
             End Using
             Assert.NotSame(first, list.Items(0))
             Assert.Equal(1, list.SelectedIndex)

@@ -33,18 +33,6 @@ Public Class WhenThenTests
     End Sub
 
     ''' <summary>
-    ''' Pumps this thread's messages (Main's, which the engine's thread waits on) until done.
-    ''' </summary>
-    Private Shared Function WaitFor(ByVal done As Func(Of Boolean)) As Boolean
-        Dim until As Date = Date.Now.AddSeconds(10)
-        Do Until done() OrElse Date.Now > until
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Return done()
-    End Function
-
-    ''' <summary>
     ''' Ticks Enable and waits until the engine has cleared it and given the links back.
     ''' </summary>
     Private Function RunEngine() As Boolean
@@ -52,24 +40,14 @@ Public Class WhenThenTests
         Return WaitFor(Function() Not Main.chkEnable.Checked AndAlso Main.lnkEvent.Enabled)
     End Function
 
-    ''' <summary>
-    ''' Calls the component's protected On... method, as it does when the user acts on it.
-    ''' </summary>
-    Private Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
-        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
-    End Sub
-
     Private Shared Sub ClickLink(ByVal link As LinkLabel)
         Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
     End Sub
 
-    Private Shared Function Repository(ByVal path As String) As String
-        Return IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../..", path))
-    End Function
-
     <Fact>
     Public Sub StartShowsTheVersionAndWhatIsSet()
-        Assert.Equal("When Then v0.60 Beta", Main.Text)
+        ' The version is the entry assembly's, the test runner's here.
+        Assert.Equal("When Then v" & Application.ProductVersion.Substring(0, 4) & " Beta", Main.Text)
         Assert.Equal("Ignoring all events ...", Main.lnkEvent.Text)
         Assert.Equal("Display a message.", Main.lnkAction.Text)
     End Sub
@@ -230,9 +208,7 @@ Public Class WhenThenTests
 
     <Fact>
     Public Sub AboutLinksReachTheBrowserAndTheUpdateCheckAsksTheVersionService()
-        Dim log As String = Path.GetTempFileName()
-        Environment.SetEnvironmentVariable("BROWSER_LOG", log)
-        Environment.SetEnvironmentVariable("BROWSER", Repository("stubs/browser/browser.sh"))
+        Dim log As String = BrowserLog()
         Dim port As Integer = New Uri(Loopback.Closed()).Port
         Dim proxy As IWebProxy = WebRequest.DefaultWebProxy
         Using about As New WT.Forms.About, answers As New DialogAnswerer(),
