@@ -36,6 +36,9 @@ Public Class Settings
 
     Public Shared Sub Save()
 
+        ' A new user has no application-data folder yet under Mono, so it is made first.
+        System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(Locations.File.Settings))
+
         ' The file is overwritten from the start, so a failed serialise leaves only what was
         ' written before the error.
         Dim writer As New System.Xml.XmlTextWriter(Locations.File.Settings, System.Text.Encoding.UTF8)
