@@ -36,25 +36,8 @@ Public Class InfiniteMonkeysTests
         Window.Show()
     End Sub
 
-    ''' <summary>
-    ''' Calls a control's protected On... method, as the user's click or key would.
-    ''' </summary>
-    Private Shared Function Raise(Of T As EventArgs)(ByVal Control As Control, ByVal Method As String, ByVal e As T) As T
-        Control.GetType().GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Control, New Object() {e})
-        Return e
-    End Function
-
     Private Shared Sub Click(ByVal Link As LinkLabel)
         Raise(Link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Link.Links(0)))
-    End Sub
-
-    Private Shared Sub WaitFor(ByVal Done As Func(Of Boolean))
-        Dim watch As Stopwatch = Stopwatch.StartNew()
-        Do Until Done() OrElse watch.ElapsedMilliseconds > 20000
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-        Assert.True(Done())
     End Sub
 
     ''' <summary>
@@ -103,8 +86,12 @@ Public Class InfiniteMonkeysTests
         Dim shown As String = "", letter As Boolean, digit As Boolean
         Assert.True(InSettings(Sub(dialog)
                                    shown = dialog.txtOutputDirectory.Text & "|" & dialog.txtBufferSize.Text & "|" & dialog.txtTotalFiles.Text & "|" & dialog.labTotalMonkeys.Text & "|" & dialog.labPriority.Text
-                                   letter = Raise(dialog.txtTotalFiles, "OnKeyDown", New KeyEventArgs(Keys.A)).SuppressKeyPress
-                                   digit = Raise(dialog.txtBufferSize, "OnKeyDown", New KeyEventArgs(Keys.D7)).SuppressKeyPress
+                                   Dim typed As New KeyEventArgs(Keys.A)
+                                   Raise(dialog.txtTotalFiles, "OnKeyDown", typed)
+                                   letter = typed.SuppressKeyPress
+                                   typed = New KeyEventArgs(Keys.D7)
+                                   Raise(dialog.txtBufferSize, "OnKeyDown", typed)
+                                   digit = typed.SuppressKeyPress
                                    dialog.txtOutputDirectory.Text = output
                                    dialog.trkTotalMonkeys.Value = 2
                                    dialog.trkMonkeyPriority.Value = 6
@@ -158,7 +145,7 @@ Public Class InfiniteMonkeysTests
         Window.cmdStart.PerformClick()
         Assert.False(Window.cmdStart.Enabled)
         Assert.True(Window.cmdStop.Enabled)
-        WaitFor(Function() Window.cmdStart.Enabled)
+        Assert.True(WaitFor(Function() Window.cmdStart.Enabled, 20000))
 
         Assert.False(Window.cmdStop.Enabled)
         Assert.Equal(0, Core.Engine.TotalRunning)
@@ -186,7 +173,7 @@ Public Class InfiniteMonkeysTests
         Window.cmdStop.PerformClick()
         Assert.True(Window.cmdStart.Enabled)
         Assert.False(Window.cmdStop.Enabled)
-        WaitFor(Function() Core.Engine.TotalRunning = 0)
+        Assert.True(WaitFor(Function() Core.Engine.TotalRunning = 0, 20000))
         Assert.All(Core.Engine.List, Sub(monkey) Assert.Equal("Stopped.", monkey.Status))
         Assert.InRange(IO.Directory.GetFiles(Folder, "*.txt").Length, 0, 2)
     End Sub
@@ -204,9 +191,7 @@ Public Class InfiniteMonkeysTests
     <Fact>
     Public Sub AboutHandsTheWebsiteToTheBrowserOnYes()
         Open(1, 2048, 1, Folder)
-        Dim log As String = IO.Path.Combine(Folder, "browser.log")
-        Environment.SetEnvironmentVariable("BROWSER_LOG", log)
-        Environment.SetEnvironmentVariable("BROWSER", IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/browser/browser.sh")))
+        Dim log As String = BrowserLog()
         Using answers As New DialogAnswerer(DialogResult.No)
             Click(Window.lnkAbout)
             answers.Answer = DialogResult.Yes
@@ -214,8 +199,7 @@ Public Class InfiniteMonkeysTests
             Assert.Equal(2, answers.Seen.Count)
             Assert.StartsWith("About: Infinite Monkeys v", answers.Seen(1))
         End Using
-        WaitFor(Function() IO.File.Exists(log))
-        Threading.Thread.Sleep(500)
+        Assert.True(WaitFor(Function() IO.File.ReadAllText(log).Length > 0))
         Assert.Equal(Common.Locations.Web.Website & vbLf, IO.File.ReadAllText(log))
     End Sub
 
@@ -271,7 +255,7 @@ Public Class InfiniteMonkeysTests
         Window.cmdStart.PerformClick()
         ' The monkeys wait for the window's thread before typing.
         IO.Directory.Delete(output)
-        WaitFor(Function() Window.cmdStart.Enabled)
+        Assert.True(WaitFor(Function() Window.cmdStart.Enabled, 20000))
         Assert.Equal(0, Core.Engine.TotalRunning)
         Assert.All(Core.Engine.List, Sub(monkey) Assert.Equal("Failed.", monkey.Status))
     End Sub
