@@ -41,6 +41,8 @@ Partial Public Class frmMain
         tmrNetwork.Enabled = False
         tmrProcessNatList.Enabled = False
         tmrStartMinimised.Enabled = False
+        ' Under Mono a tray icon still shown at exit hangs the process while it shuts down.
+        icnNotify.Visible = False
 
     End Sub
 

@@ -28,6 +28,8 @@ Public Class Main
 
     Private Sub Main_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         WT.Core.Engine.Stop()
+        ' Under Mono a tray icon still shown at exit hangs the process while it shuts down.
+        NotifyIcon.Visible = False
         WT.Common.Forms.Main = Nothing
     End Sub
 
