@@ -3,17 +3,13 @@ Namespace Global.VellaZa.IO
     Public Class Path
 
         ''' <summary>
-        ''' Whether a file can be created in the folder.
+        ''' Whether a file can be created in the folder: one is written there and removed again.
         ''' </summary>
         Public Shared Function IsWritable(ByVal Folder As String) As Boolean
-            Try
-                Dim probe As String = Global.System.IO.Path.Combine(Folder, Global.System.IO.Path.GetRandomFileName())
-                Global.System.IO.File.WriteAllText(probe, "")
-                Global.System.IO.File.Delete(probe)
-                Return True
-            Catch ex As Exception
-                Return False
-            End Try
+            Dim probe As String = Global.System.IO.Path.Combine(Folder, Global.System.IO.Path.GetRandomFileName())
+            If Not Global.VellaZa.File.Output.DataToFile("", probe) Then Return False
+            Global.System.IO.File.Delete(probe)
+            Return True
         End Function
 
     End Class
