@@ -15,8 +15,8 @@ Public Class frmAbout
     End Sub
 
     Private Sub lnkWebsite_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkWebsite.LinkClicked
-        ' Opens the link with the shell's default handler.
-        System.Diagnostics.Process.Start("http://www.routermonitor.example")
+        ' Opens the link with the project's browser launcher, as the other parts' About links do.
+        VellaZa.Network.Common.LaunchBrowser("http://www.routermonitor.example", "")
     End Sub
 
 End Class

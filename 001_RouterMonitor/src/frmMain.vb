@@ -383,7 +383,7 @@ Partial Public Class frmMain
         'Was something selected?
         If lvwLog.SelectedItems.Count > 0 Then
             'yes
-            System.Diagnostics.Process.Start("http://www.dnsstuff.com:8080/tools/tracert.ch?ip=" + lvwLog.SelectedItems(0).SubItems(2).Text)
+            VellaZa.Network.Common.LaunchBrowser("http://www.dnsstuff.com:8080/tools/tracert.ch?ip=" + lvwLog.SelectedItems(0).SubItems(2).Text, "")
         End If
 
     End Sub
@@ -393,7 +393,7 @@ Partial Public Class frmMain
         'Was something selected?
         If lvwLog.SelectedItems.Count > 0 Then
             'yes
-            System.Diagnostics.Process.Start("http://www.dnsstuff.com:8080/tools/ptr.ch?ip=" + lvwLog.SelectedItems(0).SubItems(2).Text)
+            VellaZa.Network.Common.LaunchBrowser("http://www.dnsstuff.com:8080/tools/ptr.ch?ip=" + lvwLog.SelectedItems(0).SubItems(2).Text, "")
         End If
 
     End Sub
@@ -403,7 +403,7 @@ Partial Public Class frmMain
         'Was something selected?
         If lvwLog.SelectedItems.Count > 0 Then
             'yes
-            System.Diagnostics.Process.Start("http://www.dnsstuff.com:8080/tools/city.ch?ip=" + lvwLog.SelectedItems(0).SubItems(2).Text)
+            VellaZa.Network.Common.LaunchBrowser("http://www.dnsstuff.com:8080/tools/city.ch?ip=" + lvwLog.SelectedItems(0).SubItems(2).Text, "")
         End If
 
     End Sub
@@ -413,7 +413,7 @@ Partial Public Class frmMain
         'Was something selected?
         If lvwLog.SelectedItems.Count > 0 Then
             'yes
-            System.Diagnostics.Process.Start("http://www.dnsstuff.com:8080/tools/whois.ch?ip=" + lvwLog.SelectedItems(0).SubItems(2).Text)
+            VellaZa.Network.Common.LaunchBrowser("http://www.dnsstuff.com:8080/tools/whois.ch?ip=" + lvwLog.SelectedItems(0).SubItems(2).Text, "")
         End If
 
     End Sub
@@ -423,7 +423,7 @@ Partial Public Class frmMain
         'Was something selected?
         If lvwLog.SelectedItems.Count > 0 Then
             'yes
-            System.Diagnostics.Process.Start("http://www.dnsstuff.com:8080/tools/ipall.ch?domain=" + lvwLog.SelectedItems(0).SubItems(2).Text)
+            VellaZa.Network.Common.LaunchBrowser("http://www.dnsstuff.com:8080/tools/ipall.ch?domain=" + lvwLog.SelectedItems(0).SubItems(2).Text, "")
         End If
 
     End Sub

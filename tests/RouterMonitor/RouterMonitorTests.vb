@@ -263,6 +263,28 @@ Public Class RouterMonitorTests
     End Sub
 
     <Fact>
+    Public Sub DNSToolsHandTheSelectedRowsRemoteHostAndTheWebsiteLinkItsAddressToTheBrowser()
+        Dim log As String = BrowserLog()
+        PointAt(Loopback.Closed())
+        SetLines("curr time : 10", "1) TCP 127.0.0.1:80 127.0.0.1:5000, last_use:1")
+        Engine.Process()
+        Dim Window As RouterMonitor.frmMain = Shown()
+        Dim Tools() As ToolStripMenuItem = {Window.ctxLog_DNSTools_TraceRoute, Window.ctxLog_DNSTools_ReverseDNS, Window.ctxLog_DNSTools_IPLocation, Window.ctxLog_DNSTools_IPWhoIs, Window.ctxLog_DNSTools_IPInformation}
+        ' With no row selected nothing is opened; these start first, so a leak would be in the log below.
+        Window.lvwLog.SelectedItems.Clear()
+        Array.ForEach(Tools, Sub(t) t.PerformClick())
+        Window.lvwLog.Items(0).Selected = True
+        Array.ForEach(Tools, Sub(t) t.PerformClick())
+        Using about As New RouterMonitor.frmAbout()
+            about.Show()
+            Raise(about.lnkWebsite, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(about.lnkWebsite.Links(0)))
+        End Using
+        Assert.True(WaitFor(Function() IO.File.ReadAllLines(log).Length >= 6))
+        Assert.Equal({"http://www.dnsstuff.com:8080/tools/city.ch?ip=127.0.0.1", "http://www.dnsstuff.com:8080/tools/ipall.ch?domain=127.0.0.1", "http://www.dnsstuff.com:8080/tools/ptr.ch?ip=127.0.0.1",
+                      "http://www.dnsstuff.com:8080/tools/tracert.ch?ip=127.0.0.1", "http://www.dnsstuff.com:8080/tools/whois.ch?ip=127.0.0.1", "http://www.routermonitor.example"}, IO.File.ReadAllLines(log).OrderBy(Function(l) l))
+    End Sub
+
+    <Fact>
     Public Sub StartsMinimisedWithAManualUpdateThenTheTrayShowsItAndTheKeysWork()
         Main().Close()
         PointAt(Loopback.Closed(), New SettingClasses With {.Minimised = True, .PerformManualUpdate = True})
