@@ -152,6 +152,21 @@ Public Class WhenThenTests
     End Sub
 
     <Fact>
+    Public Sub QuitClosesMainOnMainsOwnThread()
+        ' Main hides its tray icon while closing, which hangs Mono on any other thread where a tray is shown.
+        Core.Settings.SelectedEventCategory = Enumerations.EventCategory.Time
+        Core.Settings.EventTime.WaitFor = Types.EventTime.Event.ElapsedTime
+        Core.Settings.EventTime.ElapsedTime = Date.Today.AddSeconds(1)
+        Core.Settings.ActionQuickies.Action = Types.ActionQuickies.enumQuickie.QuitWhenThen
+        Dim closedOn As Threading.Thread = Nothing
+        AddHandler Main.FormClosing, Sub() closedOn = Threading.Thread.CurrentThread
+        Main.chkEnable.Checked = True
+        Assert.True(WaitFor(Function() closedOn IsNot Nothing))
+        Assert.Same(Threading.Thread.CurrentThread, closedOn)
+        Assert.Null(Common.Forms.Main)
+    End Sub
+
+    <Fact>
     Public Sub UntickingStopsTheWait()
         Core.Settings.SelectedEventCategory = Enumerations.EventCategory.Time
         Core.Settings.EventTime.WaitFor = Types.EventTime.Event.ElapsedTime

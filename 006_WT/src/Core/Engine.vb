@@ -206,8 +206,12 @@ Public Class Engine
 
             If Settings.ActionQuickies.Action = Types.ActionQuickies.enumQuickie.QuitWhenThen Then
                 ' Exit closes the forms, which ends the application because shutdown follows the
-                ' main form closing.
-                Application.Exit()
+                ' main form closing. It runs on Main's thread, which owns the forms and the tray icon.
+                If Common.Forms.Main IsNot Nothing AndAlso Common.Forms.Main.InvokeRequired Then
+                    Common.Forms.Main.Invoke(New MethodInvoker(AddressOf Application.Exit))
+                Else
+                    Application.Exit()
+                End If
                 Exit Sub
             End If
 
