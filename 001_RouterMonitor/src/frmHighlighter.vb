@@ -40,6 +40,11 @@ Public Class frmHighlighter
 
     End Sub
 
+    Private Sub frmHighlighter_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' Release the brush made in Load.
+        GradientBrush.Dispose()
+    End Sub
+
     Private Sub frmHighlighter_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.LostFocus
         Me.Close()
     End Sub

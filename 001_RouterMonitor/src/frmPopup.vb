@@ -59,10 +59,10 @@ Public Class frmPopup
 
     Dim newX As Integer, newY As Integer
 
-    newX = Screen.PrimaryScreen.WorkingArea.Width - Me.Width - 7
+    newX = Screen.PrimaryScreen.WorkingArea.Right - Me.Width - 7
     ' Margin of 7 px from the working area's right and bottom edges. Example: with a 1920x1040
-    ' working area and this 271x121 form, the form sits at (1642, 912).
-    newY = Screen.PrimaryScreen.WorkingArea.Height - Me.Height - 7
+    ' working area at (0, 0) and this 271x121 form, the form sits at (1642, 912).
+    newY = Screen.PrimaryScreen.WorkingArea.Bottom - Me.Height - 7
 
     Me.Location = New Point(newX, newY)
 
@@ -85,6 +85,9 @@ Public Class frmPopup
     ' All timers are stopped so that none ticks while the form is closing.
     Me.tmrBeginFade.Enabled = False
     Me.tmrFade.Enabled = False
+    ' Release the paint gradients made in Load.
+    GradientTitle.Dispose()
+    GradientBody.Dispose()
 
     ' Set the global (non-existent) reference to nothing
     Common.Forms.frmPopup = Nothing

@@ -1,12 +1,13 @@
 Public Class frmSettings
 
     Private Sub frmSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The grid edits this settings object itself, not a copy.
-        prpSettings.SelectedObject = Common.Settings.Current
+        ' The grid edits a copy, which Save makes the current settings and Cancel drops.
+        prpSettings.SelectedObject = Common.Settings.Current.Clone()
     End Sub
 
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         ' Save the edits before applying them, then reload.
+        Common.Settings.Current = prpSettings.SelectedObject
         Common.Settings.Save()
         Common.Settings.Apply()
         Common.Settings.Load()

@@ -82,6 +82,23 @@ Public Class RouterMonitorTests
             Assert.Equal("Error downloading missing.txt: (404) Not Found.", GUI.StatusGeneral)
             Assert.False(NatList.Test())
         End Using
+
+        ' A router that drops the connection partway through the list.
+        Dim dropping As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        dropping.Start()
+        Dim drop As New Threading.Thread(Sub()
+                                             Using s As Net.Sockets.Socket = dropping.AcceptSocket()
+                                                 s.Receive(New Byte(4095) {})
+                                                 s.Send(Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Length: 1000" & vbCrLf & vbCrLf & "curr time : 5" & vbCrLf))
+                                                 Threading.Thread.Sleep(200)
+                                                 s.LingerState = New Net.Sockets.LingerOption(True, 0)
+                                             End Using
+                                         End Sub)
+        drop.Start()
+        PointAt("http://" & dropping.LocalEndpoint.ToString() & "/")
+        Assert.False(NatList.Test())
+        Assert.Equal("Failed.", GUI.StatusNetwork)
+        dropping.Stop()
         PointAt(Loopback.Closed())
         GUI.StatusGeneral = ""
         Assert.False(NatList.Test())
@@ -225,6 +242,7 @@ Public Class RouterMonitorTests
             PointAt(router.Address, New SettingClasses With {.Username = "user", .Password = "pässword", .UpdateRate = 3, .PortFilter = "80*"})
             Dim Address As String = Settings.Current.IP
             Settings.Save()
+            Assert.DoesNotContain("pässword", IO.File.ReadAllText(Locations.File.SettingsXML))
             Settings.Current = New SettingClasses()
             Settings.Load()
             Assert.Equal({Address, "user", "pässword", "80*"}, {Settings.Current.IP, Settings.Current.Username, Settings.Current.Password, Settings.Current.PortFilter})
@@ -250,6 +268,16 @@ Public Class RouterMonitorTests
                 window.cmdTest.PerformClick()
                 Assert.StartsWith("Test: Failure", answers.Seen.Last())
             End Using
+
+            ' The window edits a copy: Cancel drops the edit, Save keeps it.
+            For Each Save As Boolean In {False, True}
+                Using window As New RouterMonitor.frmSettings()
+                    window.Show()
+                    CType(window.prpSettings.SelectedObject, SettingClasses).Username = "edited"
+                    If Save Then window.cmdSave.PerformClick() Else window.cmdCancel.PerformClick()
+                End Using
+                Assert.Equal(If(Save, "edited", "user"), Settings.Current.Username)
+            Next
         End Using
     End Sub
 

@@ -42,9 +42,8 @@ Public Class GUI
                 ' seconds, shown as "02:00".
                 Dim ConnAge As TimeSpan = TimeSpan.FromSeconds(Core.Engine.CurrentTime - Age)
 
-                ' Only minutes and seconds are shown and hours are dropped, so 3725 seconds reads
-                ' "02:05".
-                Time = Format(ConnAge.Minutes, "00") & ":" & Format(ConnAge.Seconds, "00")
+                ' Whole minutes and seconds are shown, so 3725 seconds reads "62:05".
+                Time = Format(Int(ConnAge.TotalMinutes), "00") & ":" & Format(ConnAge.Seconds, "00")
             Catch ex As Exception
                 Time = "Error"
             End Try

@@ -173,6 +173,21 @@ Public Class SettingClasses
     End Property
 
     ''' <summary>
+    ''' XmlSerializer calls this before writing Password: the file keeps only _Password, and a
+    ''' Password element in a file is still read.
+    ''' </summary>
+    Public Function ShouldSerializePassword() As Boolean
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' A copy for the settings window to edit, so that Cancel leaves these settings as they were.
+    ''' </summary>
+    Public Function Clone() As SettingClasses
+        Return DirectCast(MemberwiseClone(), SettingClasses)
+    End Function
+
+    ''' <summary>
     ''' Neither Apply nor Load puts this port into a URL.
     ''' </summary>
     <System.ComponentModel.DefaultValue(GetType(Integer), "80")> _

@@ -33,7 +33,7 @@ Public Class NatList
 
     ''' <summary>
     ''' Runs the download on the caller's thread and reports whether any line came back. Status text
-    ''' and ReadyForProcessing are left alone unless the request or response fails.
+    ''' and ReadyForProcessing are left alone unless the request, response or read fails.
     ''' </summary>
     Public Shared Function Test() As Boolean
 
@@ -89,19 +89,27 @@ Public Class NatList
         'store stream data
         Buffer = New Char(1024) {}
         StrBuilder = New StringBuilder()
-        ' The buffer holds 1025 chars and each read asks for 1024, so every read fits.
-        CharCount = Reader.Read(Buffer, 0, 1024)
-
-        'Clear and read lines in to memory
-        SyncLock Lines
-            Lines.Clear()
-        End SyncLock
-        While CharCount > 0
-            StrBuilder.Append(Buffer, 0, CharCount)
+        Try
+            ' The buffer holds 1025 chars and each read asks for 1024, so every read fits.
             CharCount = Reader.Read(Buffer, 0, 1024)
-        End While
-        Reader.Close()
-        WebResponse.Close()
+
+            'Clear and read lines in to memory
+            SyncLock Lines
+                Lines.Clear()
+            End SyncLock
+            While CharCount > 0
+                StrBuilder.Append(Buffer, 0, CharCount)
+                CharCount = Reader.Read(Buffer, 0, 1024)
+            End While
+        Catch ex As Exception
+            ' The connection dropped while the list was being read.
+            GUI.StatusGeneral = "Error downloading " & Settings.Current.NatList & ": " & ex.Message
+            GUI.StatusNetwork = "Failed."
+            Exit Sub
+        Finally
+            Reader.Close()
+            WebResponse.Close()
+        End Try
 
         'Process lines
         If StrBuilder.Length > 0 Then
