@@ -85,9 +85,20 @@ Public Class WhenThenTests
             Assert.Equal(" Time", dialog.graCategory.TextString)
             dialog.radTime_TimeElapsed.Checked = True
             dialog.dateTimeElapsed.Value = Date.Today.AddSeconds(90)
+            Assert.Equal("00h : 01m : 30s", dialog.dateTimeElapsed.Text)
             dialog.cmdOkay.PerformClick()
         End Using
-        Assert.Equal(Date.Today.AddSeconds(90).ToLongTimeString & " has elapsed ...", Main.lnkEvent.Text)
+        Assert.Equal("00:01:30 has elapsed ...", Main.lnkEvent.Text)
+
+        ' A target dropped on a child window is told by its top-level window's class.
+        Dim title As String = "WT class " & Guid.NewGuid().ToString()
+        Using other As Process = Process.Start("xmessage", "-geometry +20+20 -title """ & title & """ text")
+            Assert.True(WaitFor(Function() VellaZa.Win32.User32.UnsafeNativeMethods.FindWindow(Nothing, title) <> IntPtr.Zero))
+            Dim child As IntPtr = VellaZa.Win32.User32.UnsafeNativeMethods.WindowFromPoint(30, 30)
+            Assert.NotEqual(IntPtr.Zero, VellaZa.Win32.User32.UnsafeNativeMethods.GetParent(child))
+            Assert.Equal("Xmessage", Core.Control.GetParentWindowClass(child))
+            other.Kill()
+        End Using
     End Sub
 
     <Fact>
@@ -178,6 +189,15 @@ Public Class WhenThenTests
         Threading.Thread.Sleep(1500)
         Application.DoEvents()
         Assert.Equal("When Then is remaining idle.", Main.tssGeneral.Text)
+
+        ' Ticked again at once, only the newest wait acts.
+        Using answers As New DialogAnswerer()
+            Main.chkEnable.Checked = True
+            Main.chkEnable.Checked = False
+            Main.chkEnable.Checked = True
+            Assert.True(WaitFor(Function() answers.Seen.Count > 0))
+            Assert.False(WaitFor(Function() answers.Seen.Count > 1, 1500))
+        End Using
     End Sub
 
     <Fact>

@@ -71,7 +71,7 @@ Public Class Control
             If CInt(pp) <> Nothing Then
                 parentText = VellaZa.Win32.User32.ClassName(CStr(CInt(pp)))
             Else
-                parentText = VellaZa.Win32.User32.ClassName(CStr(CInt(Handle)))
+                parentText = VellaZa.Win32.User32.ClassName(CStr(CInt(p)))
             End If
             p = pp
         Loop Until CInt(pp) = Nothing

@@ -96,7 +96,8 @@ Public Class Engine
             WindowLocation = Control.GetWindowRectangle(Control.GetWindowHandle)
         End If
 
-        While (Enabled = True) AndAlso (Triggered = False)
+        ' A Start after Stop hands the wait to a new thread; this one then ends without acting.
+        While (Enabled = True) AndAlso (Triggered = False) AndAlso (threadEventWindow Is Threading.Thread.CurrentThread)
             If Settings.SelectedEventCategory = Enumerations.EventCategory.Window Then
                 Select Case Settings.EventWindow.WaitForItTo
                     Case Types.EventWindow.Event.Close
@@ -146,6 +147,8 @@ Public Class Engine
 
                     Case Types.EventProcess.Event.GuiStopsResponding
 
+                        ' The process object keeps its last Responding answer until Refresh.
+                        Settings.EventProcess.ProcessItem.Process.Refresh()
                         Triggered = Not (Settings.EventProcess.ProcessItem.Process.Responding)
 
                 End Select
@@ -175,6 +178,8 @@ Public Class Engine
             ' The poll interval, which also bounds how long Stop takes to take effect.
             Threading.Thread.Sleep(400)
         End While
+
+        If threadEventWindow IsNot Threading.Thread.CurrentThread Then Exit Sub
 
         ' If Enabled is still True, the loop ended because Triggered was set rather than because
         ' Stop was called.

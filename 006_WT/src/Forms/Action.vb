@@ -149,6 +149,7 @@ Public Class Action
     Private Sub cmdEmail_EditAccounts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEmail_EditAccounts.Click
         WT.Common.Forms.EmailAccounts = New EmailAccounts
         WT.Common.Forms.EmailAccounts.ShowDialog(Me)
+        WT.Common.Forms.EmailAccounts.Dispose()
     End Sub
 End Class
 End Namespace

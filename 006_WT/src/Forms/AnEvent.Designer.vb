@@ -403,7 +403,7 @@ Partial Class AnEvent
         '
         'dateTimeElapsed
         '
-        Me.dateTimeElapsed.CustomFormat = "hh'h' : mm'm' : ss's'"
+        Me.dateTimeElapsed.CustomFormat = "HH'h' : mm'm' : ss's'"
         Me.dateTimeElapsed.DropDownAlign = System.Windows.Forms.LeftRightAlignment.Right
         Me.dateTimeElapsed.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dateTimeElapsed.Location = New System.Drawing.Point(90, 74)

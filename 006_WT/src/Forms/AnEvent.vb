@@ -50,7 +50,9 @@ Public Class AnEvent
         cboProcess_Process.Enabled = False
 
         ' Generate cursor
-        CursorTarget = New System.Windows.Forms.Cursor(New System.Drawing.Bitmap(Me.picTargetCursor.Image).GetHicon)
+        Using TargetBitmap As New System.Drawing.Bitmap(Me.picTargetCursor.Image)
+            CursorTarget = New System.Windows.Forms.Cursor(TargetBitmap.GetHicon)
+        End Using
 
         ' Populate ...
         Me.lvwCategories.Items.Item(0).Selected = True

@@ -12,8 +12,8 @@ Public Class EventTime
 			Case [Event].TargetTime
 				Return "The date && time is " & Me.TargetTime.ToString
 			Case [Event].ElapsedTime
-				' Only the time of day is shown, so any date part is dropped.
-				Return Me.ElapsedTime.ToLongTimeString & " has elapsed"
+				' Only the hours, minutes and seconds are shown, on a 24-hour clock, so any date part is dropped.
+				Return Me.ElapsedTime.ToString("HH:mm:ss") & " has elapsed"
 		End Select
 		Return "Unknown"
 	End Function
