@@ -13,7 +13,8 @@ Public Class TextBox
             Case Keys.NumPad0, Keys.NumPad1, Keys.NumPad2, Keys.NumPad3, Keys.NumPad4, Keys.NumPad5, Keys.NumPad6, Keys.NumPad7, Keys.NumPad8, Keys.NumPad9
                 e.SuppressKeyPress = False
             Case Keys.D0, Keys.D1, Keys.D2, Keys.D3, Keys.D4, Keys.D5, Keys.D6, Keys.D7, Keys.D8, Keys.D9
-                e.SuppressKeyPress = False
+                ' With Shift held, these keys type the symbols above the digits.
+                e.SuppressKeyPress = e.Shift
 
             Case Keys.Delete, Keys.Back, Keys.Escape, Keys.Left, Keys.Right, Keys.Up, Keys.Down, Keys.Home, Keys.End
                 e.SuppressKeyPress = False
