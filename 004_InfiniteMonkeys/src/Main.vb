@@ -83,9 +83,12 @@ Public Class Main
 
     Private Sub lnkSettings_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkSettings.LinkClicked
         ' A new Settings form is made on every click and stored in Common.Forms.Settings.
-        ' ShowDialog blocks until it closes.
+        ' ShowDialog blocks until it closes; its FormClosing clears that reference, so it is
+        ' disposed through its own.
         Common.Forms.Settings = New Forms.Settings
-        Common.Forms.Settings.ShowDialog(Me)
+        Using Dialog As Forms.Settings = Common.Forms.Settings
+            Dialog.ShowDialog(Me)
+        End Using
     End Sub
 
 End Class

@@ -3,11 +3,17 @@ Imports VellaZa.GUI
 Namespace Forms
 Public Class Settings
 
+    ''' <summary>
+    ''' The priority the dialog opened with, or the one Save stored; FormClosing puts it back.
+    ''' </summary>
+    Private KeptPriority As ThreadPriorityLevel
+
     Private Sub Settings_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Registers the open dialog so other code can reach it. It is cleared again in
         ' FormClosing.
         Common.Forms.Settings = Me
+        KeptPriority = Common.Settings.Main.MonkeyPriorities
 
         ' Monkey priorities
         Select Case Common.Settings.Main.MonkeyPriorities
@@ -49,6 +55,7 @@ Public Class Settings
     Private Sub Settings_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         Common.Forms.Settings = Nothing
+        Common.Settings.Main.MonkeyPriorities = KeptPriority
 
     End Sub
 
@@ -99,6 +106,7 @@ Public Class Settings
         End Select
 
         ' Save and re-populate monkeys
+        KeptPriority = Common.Settings.Main.MonkeyPriorities
         Common.Settings.Save()
         ' Settings are stored first, then the monkeys are rebuilt from them, then the display is
         ' refreshed from the new monkeys.
@@ -113,8 +121,8 @@ Public Class Settings
     End Sub
 
     ''' <summary>
-    ''' This writes the priority to the settings at once, so moving the slider and then cancelling
-    ''' leaves the new value in memory.
+    ''' This writes the priority to the settings at once; closing without Save puts back the one
+    ''' the dialog opened with.
     ''' </summary>
     Private Sub trkMonkeyPriority_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles trkMonkeyPriority.Scroll
         Select Case trkMonkeyPriority.Value
@@ -155,7 +163,7 @@ Public Class Settings
     End Sub
 
     Private Sub txtTotalFiles_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtTotalFiles.KeyDown
-        TextBox.IntegersOnly(txtBufferSize, e)
+        TextBox.IntegersOnly(txtTotalFiles, e)
     End Sub
 
     Private Sub txtOutputDirectory_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOutputDirectory.KeyDown
