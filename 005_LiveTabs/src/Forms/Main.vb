@@ -66,7 +66,7 @@ Public Class Main
 
     End Sub
 
-    Private Sub cmdRemoveTab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddTab.Click
+    Private Sub cmdRemoveTab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRemoveTab.Click
 
 
     End Sub
