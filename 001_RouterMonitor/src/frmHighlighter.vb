@@ -4,8 +4,7 @@ Public Class frmHighlighter
 
     Protected Overrides ReadOnly Property CreateParams() As System.Windows.Forms.CreateParams
         Get
-            Dim cpars As CreateParams = VellaZa.GUI.Common.GetCreateParamsForDropShadow(MyBase.CreateParams)
-            Return cpars
+            Return VellaZa.GUI.Common.GetCreateParamsForDropShadow(MyBase.CreateParams)
         End Get
     End Property
 

@@ -103,7 +103,7 @@ Public Class SettingClasses
     Public _IP As String = "192.168.0.1"
     Public _Username As String = "admin"
     Public _Password As String = ""
-    Public _Port As Integer = CInt("80")
+    Public _Port As Integer = 80
     Public _NatList As String = "NATLIST.TXT"
     ''' <summary>
     ''' A value of 0 leaves automatic refresh off until a rate is set.

@@ -19,8 +19,7 @@ Public Class DNS
     End Sub  'Resolve
 
     Private Shared Sub doResolve(ByVal IP As Object)
-        IP = DirectCast(IP, String)
-        Dim Result As System.Net.IPHostEntry = New System.Net.IPHostEntry
+        Dim Result As System.Net.IPHostEntry
 
         Try
             Result = System.Net.Dns.GetHostEntry(IP)

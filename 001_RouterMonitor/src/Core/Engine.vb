@@ -20,7 +20,7 @@ Public Class Engine
         Dim Source As String
         Dim Destination As String
         Dim I As Integer
-        Dim V As Integer
+        Dim Port As Integer
         Dim SourcePort As Integer
         Dim S As String
         Dim Regex_Header As New Regex("^[0-9]*\) ")
@@ -37,12 +37,12 @@ Public Class Engine
         Regex_Destination = New Regex("\b\d{1,3}\.\d{1,3}\.\d{1,3}\.\d{1,3}:[0-9]*,")
         Regex_LastUse = New Regex("last_use:")
 
-        ' These fields and V are set once, not per entry, so an entry missing a field is listed
+        ' These fields and Port are set once, not per entry, so an entry missing a field is listed
         ' with the previous entry's value.
         Protocol = "???"
         Destination = "???"
         Source = "???"
-        V = 0
+        Port = 0
         I = 0
 
         'UI
@@ -74,11 +74,11 @@ Public Class Engine
 
                     ' 3725 seconds shows as 01:02:05. Hours wraps at 24, so whole days are not
                     ' shown.
-                    Dim TimeSpan As TimeSpan = TimeSpan.FromSeconds(CurrentTime - LastReclaimTime)
+                    Dim Uptime As TimeSpan = TimeSpan.FromSeconds(CurrentTime - LastReclaimTime)
                     Common.GUI.StatusUptime = _
-                        Format(TimeSpan.Hours, "00") & ":" & _
-                        Format(TimeSpan.Minutes, "00") & ":" & _
-                        Format(TimeSpan.Seconds, "00")
+                        Format(Uptime.Hours, "00") & ":" & _
+                        Format(Uptime.Minutes, "00") & ":" & _
+                        Format(Uptime.Seconds, "00")
 
                 End If
 
@@ -100,9 +100,9 @@ Public Class Engine
                         Dim SourceParts() As String
                         SourceParts = Match.Value.Split(":")
                         Source = SourceParts(0)
-                        ' The port part may be empty, and then V keeps its previous value.
+                        ' The port part may be empty, and then Port keeps its previous value.
                         If Integer.TryParse(SourceParts(1), SourcePort) Then
-                            V = SourceParts(1)
+                            Port = SourcePort
                         End If
                     End If
 
@@ -143,7 +143,7 @@ Public Class Engine
 
                     ' Counts entry lines only, not comment or other lines.
                     I += 1
-                    GUI.AddLogItem(Protocol, Destination, Source, V, LastReclaimTime)
+                    GUI.AddLogItem(Protocol, Destination, Source, Port, LastReclaimTime)
                 End If
 
 
