@@ -33,8 +33,6 @@ Public Class Main
         labType.Parent = graBkg
         labItem.Parent = graBkg
         cmdPauseResume.Parent = graBkg
-        labType.Parent = graBkg
-        labItem.Parent = graBkg
         ' labItem runs from x 84 to 1165 and covers the pause button at x 478, so the button must
         ' be brought in front of it to stay clickable.
         cmdPauseResume.BringToFront()
@@ -59,8 +57,8 @@ Public Class Main
     Private Sub Main_Resize(ByVal sender As Object, _
                             ByVal e As System.EventArgs) Handles Me.Resize
 
-        ' Adjust the history issue so that it fills the window
-        ' properly. Without this, powers of Paint would be required.
+        ' Adjust the history list so that it fills the window
+        ' properly.
         colFilename.Width = lvwHistory.Width - 79
 
     End Sub
@@ -112,15 +110,15 @@ Public Class Main
 
     'Type Label
 
-    Private Sub lab_HItem_MouseDown(ByVal sender As Object, _
-                                    ByVal e As System.Windows.Forms.MouseEventArgs) Handles labType.MouseDown
+    Private Sub labType_MouseDown(ByVal sender As Object, _
+                                  ByVal e As System.Windows.Forms.MouseEventArgs) Handles labType.MouseDown
 
         DragMouseOffset = VellaZa.Forms.Control.FormInitialiseMouseDown(e)
 
     End Sub
 
-    Private Sub lab_HItem_MouseMove(ByVal sender As Object, _
-                                    ByVal e As System.Windows.Forms.MouseEventArgs) Handles labType.MouseMove
+    Private Sub labType_MouseMove(ByVal sender As Object, _
+                                  ByVal e As System.Windows.Forms.MouseEventArgs) Handles labType.MouseMove
 
         VellaZa.Forms.Control.FormDragMouseMove(DragMouseOffset, sender, e)
 
@@ -305,7 +303,7 @@ Public Class Main
 
         'Display about window
         Common.Forms.About = New About
-        Common.Forms.About.ShowDialog((Me))
+        Common.Forms.About.ShowDialog(Me)
 
     End Sub
 
