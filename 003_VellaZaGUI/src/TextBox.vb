@@ -4,7 +4,7 @@ Public Class TextBox
     ''' Makes a textbox accept only integer numbers
     ''' </summary>
     ''' <param name="TextBox">the textbox</param>
-    ''' <param name="e">keydownyour event (KeyEventArgs e)</param>
+    ''' <param name="e">the KeyDown event's arguments</param>
     Public Shared Sub IntegersOnly(ByRef TextBox As System.Windows.Forms.TextBox, ByRef e As System.Windows.Forms.KeyEventArgs)
 
         ' Call this from the KeyDown handler: setting SuppressKeyPress there stops the character
