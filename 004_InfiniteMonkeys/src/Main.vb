@@ -18,7 +18,7 @@ Public Class Main
         Common.Settings.Load()
         ' populate monkeys
         Core.Engine.PopulateMonkeys()
-        ' diplay them
+        ' display them
         Common.GUI.DisplayMonkeys()
     End Sub
 

@@ -13,20 +13,15 @@ Public Class GUI
 
         If (Common.Forms.Main.lvwMonkeys.InvokeRequired) Then
 
-            Dim d As New GUI.MonkeyStatusCallBack(AddressOf MonkeyStatus)
-            Common.Forms.Main.lvwMonkeys.Invoke(d, New Object() {Monkey})
+            Common.Forms.Main.lvwMonkeys.Invoke(New MonkeyStatusCallBack(AddressOf MonkeyStatus), New Object() {Monkey})
 
         Else
 
-            Dim thecheck As Monkey = Nothing
-
             For Each item As ListViewItem In Common.Forms.Main.lvwMonkeys.Items
-
-                thecheck = CType(item.Tag, Monkey)
 
                 ' This is a reference comparison: each row's Tag holds the same Monkey object that
                 ' DisplayMonkeys stored.
-                If (thecheck Is Monkey) Then
+                If (item.Tag Is Monkey) Then
                     ' Column order comes from DisplayMonkeys: 0 is the name, 1 the status and 2
                     ' the progress.
                     item.SubItems(2).Text = Monkey.Progress.ToString & " of " & Monkey.TotalFiles.ToString

@@ -19,11 +19,11 @@ Public Class Settings
         Dim reader As New System.Xml.XmlTextReader(Locations.File.Settings)
         ' With no resolver, external DTDs or entities named in the file are not fetched.
         reader.XmlResolver = Nothing
-        Dim XmlSerialised As New System.Xml.Serialization.XmlSerializer(GetType(InfiniteMonkeys.Types.Settings))
+        Dim Serialiser As New System.Xml.Serialization.XmlSerializer(GetType(InfiniteMonkeys.Types.Settings))
 
         Try
             ' Any failure to deserialise is swallowed, and the previous settings stay in place.
-            Main = DirectCast(XmlSerialised.Deserialize(reader), InfiniteMonkeys.Types.Settings)
+            Main = DirectCast(Serialiser.Deserialize(reader), InfiniteMonkeys.Types.Settings)
         Catch exception As Exception
         Finally : If reader IsNot Nothing Then reader.Close()
         End Try
@@ -42,7 +42,7 @@ Public Class Settings
         ' The file is overwritten from the start, so a failed serialise leaves only what was
         ' written before the error.
         Dim writer As New System.Xml.XmlTextWriter(Locations.File.Settings, System.Text.Encoding.UTF8)
-        Dim XmlSerialised As New System.Xml.Serialization.XmlSerializer(GetType(InfiniteMonkeys.Types.Settings))
+        Dim Serialiser As New System.Xml.Serialization.XmlSerializer(GetType(InfiniteMonkeys.Types.Settings))
 
         ' Setup formatting and indentation.
         writer.Formatting = System.Xml.Formatting.Indented
@@ -50,7 +50,7 @@ Public Class Settings
         writer.IndentChar = ControlChars.Tab
 
         ' Now write:
-        Try : XmlSerialised.Serialize(writer, Main)
+        Try : Serialiser.Serialize(writer, Main)
         Catch exception As Exception
             MessageBox.Show( _
                 "There was an error while trying to settings." & ControlChars.NewLine & _

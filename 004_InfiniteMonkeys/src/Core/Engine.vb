@@ -5,8 +5,7 @@ Public Class Engine
     Public Shared TotalRunning As Integer = 0
 
     Public Shared Sub AddMonkey(ByVal Name As String)
-        Dim monkey As New Types.Monkey(Name)
-        List.Add(monkey)
+        List.Add(New Types.Monkey(Name))
     End Sub
 
     Public Shared Sub AddMonkey(ByVal Monkey As Types.Monkey)
@@ -32,7 +31,7 @@ Public Class Engine
 
             Monkey.Start()
             ' This counts each started monkey. The GUI re-enables Start when it is back at zero.
-            TotalRunning = (TotalRunning + 1)
+            TotalRunning += 1
 
         Next
     End Sub
@@ -69,9 +68,9 @@ Public Class Engine
 
             If Not (exists) Then found = True
             ' This resets the flag so the next attempt is judged on its own.
-            If (exists = True) Then exists = False
+            exists = False
 
-            tries = (tries + 1)
+            tries += 1
         End While
 
         Return name

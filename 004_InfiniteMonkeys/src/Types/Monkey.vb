@@ -87,7 +87,7 @@ Public Class Monkey
                     buffer(i) = CByte(keys.Next(32, 127))
                 Next
                 System.IO.File.WriteAllBytes(System.IO.Path.Combine(Directory, Name & " " & (Progress + 1).ToString & ".txt"), buffer)
-                Progress = (Progress + 1)
+                Progress += 1
                 Common.GUI.MonkeyStatus(Me)
             End While
             Status = If(stopped.IsCancellationRequested, "Stopped.", "Finished.")
