@@ -1,4 +1,3 @@
-Imports VellaZa.Network
 Imports LiveTabs.Common
 
 Namespace Core

@@ -35,13 +35,10 @@ Public Class Windows
         For Each Process As Process In Process.GetProcesses
 
             ' Make sure we only add real processes with titles
-            If Process.MainWindowTitle.ToString.Length > 0 Then
+            If Process.MainWindowTitle.Length > 0 Then
 
-                ' Create tab process
-                Dim tabProce As New Types.tabProcess(Process)
-
-                ' Create and fill the combo box
-                Common.Forms.Main.cboWindowList.Items.Add(tabProce)
+                ' Create a tab process and fill the combo box with it
+                Common.Forms.Main.cboWindowList.Items.Add(New Types.tabProcess(Process))
 
             End If
 

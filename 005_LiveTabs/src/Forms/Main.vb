@@ -1,4 +1,3 @@
-Imports VellaZa.Network
 Imports Glass
 
 Namespace Forms
@@ -8,8 +7,6 @@ Namespace Forms
 ''' available.
 ''' </summary>
 Public Class Main
-
-    Private HThumb As IntPtr
 
     Private Sub Main_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -9,7 +9,7 @@ Public Class tabProcess
     Friend UnderlyingProcess As Process
     Public Overrides Function ToString() As String
         ' The parameterless constructor leaves this Nothing, so a placeholder is shown instead.
-        If Not (UnderlyingProcess Is Nothing) Then
+        If UnderlyingProcess IsNot Nothing Then
             Return UnderlyingProcess.MainWindowTitle
         End If
         Return "(doesn't exist)"
