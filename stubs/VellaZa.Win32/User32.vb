@@ -102,10 +102,6 @@ Public Class User32
         Return OnWindow(handle, Function(d) WindowClass(d, handle), "")
     End Function
 
-    Public Shared Function ClassName(ByVal handle As String) As String
-        Return ClassName(New IntPtr(CLng(handle)))
-    End Function
-
 #Region "X server"
     ' One connection of this library's own, opened on first use ($DISPLAY) and shared by every thread
     ' under Gate; without a display every answer is that of a dead window.

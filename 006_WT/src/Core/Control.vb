@@ -12,7 +12,7 @@ Public Class Control
     ''' erases it. Every frame drawn must be drawn once more to remove it.
     ''' </summary>
     Public Shared Sub HighlightWindow(ByVal Handle As IntPtr, Optional ByVal RemoveHighlight As Boolean = False)
-        Dim r2 As Rectangle = VellaZa.Win32.User32.GetWindowRect(Handle)
+        Dim WindowRectangle As Rectangle = VellaZa.Win32.User32.GetWindowRect(Handle)
         If RemoveHighlight Then
             ControlPaint.DrawReversibleFrame(VellaZa.Win32.User32.GetWindowRect(LastHightlightHandle), Color.Black, FrameStyle.Thick)
             LastHightlightHandle = IntPtr.Zero
@@ -25,7 +25,7 @@ Public Class Control
             If LastHightlightHandle.Equals(IntPtr.Zero) = False Then
                 ControlPaint.DrawReversibleFrame(VellaZa.Win32.User32.GetWindowRect(LastHightlightHandle), Color.Black, FrameStyle.Thick)
             End If
-            ControlPaint.DrawReversibleFrame(r2, Color.Black, FrameStyle.Thick)
+            ControlPaint.DrawReversibleFrame(WindowRectangle, Color.Black, FrameStyle.Thick)
         End If
         LastHightlightHandle = Handle
     End Sub
@@ -35,16 +35,16 @@ Public Class Control
         Dim pp As IntPtr
         Dim parentText As String = ""
         ' Walks GetParent up to the top-level window and returns that window's text. A handle with
-        ' no parent yields its own text. Comparing to Nothing here means comparing to zero.
+        ' no parent yields its own text.
         Do
             pp = VellaZa.Win32.User32.UnsafeNativeMethods.GetParent(p)
-            If CInt(pp) <> Nothing Then
+            If pp <> IntPtr.Zero Then
                 parentText = VellaZa.Win32.User32.WindowText(pp)
             Else
                 parentText = VellaZa.Win32.User32.WindowText(p)
             End If
             p = pp
-        Loop Until CInt(pp) = Nothing
+        Loop Until pp = IntPtr.Zero
         Return parentText
     End Function
     ''' <summary>
@@ -53,13 +53,12 @@ Public Class Control
     Public Shared Function GetParentWindowHandle(ByVal Handle As IntPtr) As IntPtr
         Dim p As IntPtr = Handle
         Dim pp As IntPtr
-        Dim parentText As String = ""
         Do
             pp = VellaZa.Win32.User32.UnsafeNativeMethods.GetParent(p)
-            If CInt(pp) <> Nothing Then
+            If pp <> IntPtr.Zero Then
                 p = pp
             End If
-        Loop Until CInt(pp) = Nothing
+        Loop Until pp = IntPtr.Zero
         Return p
     End Function
     Public Shared Function GetParentWindowClass(ByVal Handle As IntPtr) As String
@@ -68,13 +67,13 @@ Public Class Control
         Dim parentText As String = ""
         Do
             pp = VellaZa.Win32.User32.UnsafeNativeMethods.GetParent(p)
-            If CInt(pp) <> Nothing Then
-                parentText = VellaZa.Win32.User32.ClassName(CStr(CInt(pp)))
+            If pp <> IntPtr.Zero Then
+                parentText = VellaZa.Win32.User32.ClassName(pp)
             Else
-                parentText = VellaZa.Win32.User32.ClassName(CStr(CInt(p)))
+                parentText = VellaZa.Win32.User32.ClassName(p)
             End If
             p = pp
-        Loop Until CInt(pp) = Nothing
+        Loop Until pp = IntPtr.Zero
         Return parentText
     End Function
 
@@ -87,13 +86,13 @@ Public Class Control
         Dim LastRectangle As Rectangle
         Do
             pp = VellaZa.Win32.User32.UnsafeNativeMethods.GetParent(p)
-            If CInt(pp) <> Nothing Then
+            If pp <> IntPtr.Zero Then
                 LastRectangle = VellaZa.Win32.User32.GetWindowRect(pp)
             Else
                 LastRectangle = VellaZa.Win32.User32.GetWindowRect(p)
             End If
             p = pp
-        Loop Until CInt(pp) = Nothing
+        Loop Until pp = IntPtr.Zero
         Return LastRectangle
     End Function
 

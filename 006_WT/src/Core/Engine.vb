@@ -4,7 +4,7 @@ Namespace Core
 ''' </summary>
 Public Class Engine
 
-    Private Shared threadEventWindow As Threading.Thread
+    Private Shared EventThread As Threading.Thread
     ''' <summary>
     ''' Written by the UI thread and read by the worker. Clearing it ends the poll loop within one
     ''' sleep.
@@ -22,8 +22,8 @@ Public Class Engine
 
         ' The wait runs off the UI thread. Every form update it makes goes through Common.GUI,
         ' which marshals back to the UI thread.
-        threadEventWindow = New Threading.Thread(New System.Threading.ThreadStart(AddressOf doEventWindow))
-        threadEventWindow.Start()
+        EventThread = New Threading.Thread(New System.Threading.ThreadStart(AddressOf WaitForEvent))
+        EventThread.Start()
     End Sub
 
     Public Shared Sub [Stop]()
@@ -36,7 +36,7 @@ Public Class Engine
     ''' Validates the chosen event, records a baseline, then polls every 400 ms until the event
     ''' triggers or Enabled is cleared.
     ''' </summary>
-    Private Shared Sub doEventWindow()
+    Private Shared Sub WaitForEvent()
         Dim Triggered As Boolean = False
         Dim WindowLocation As Drawing.Rectangle
         Dim WindowText As String = ""
@@ -97,7 +97,7 @@ Public Class Engine
         End If
 
         ' A Start after Stop hands the wait to a new thread; this one then ends without acting.
-        While (Enabled = True) AndAlso (Triggered = False) AndAlso (threadEventWindow Is Threading.Thread.CurrentThread)
+        While (Enabled = True) AndAlso (Triggered = False) AndAlso (EventThread Is Threading.Thread.CurrentThread)
             If Settings.SelectedEventCategory = Enumerations.EventCategory.Window Then
                 Select Case Settings.EventWindow.WaitForItTo
                     Case Types.EventWindow.Event.Close
@@ -118,7 +118,7 @@ Public Class Engine
 
                     Case Types.EventWindow.Event.ChangesTitle
 
-                        Triggered = Not (Control.GetParentWindowText(Control.GetWindowHandle) = WindowText)
+                        Triggered = Control.GetParentWindowText(Control.GetWindowHandle) <> WindowText
 
                     Case Types.EventWindow.Event.ChangesPosition
 
@@ -126,7 +126,7 @@ Public Class Engine
 
                         ' Only Left and Top are compared, so a resize that keeps the top-left
                         ' corner in place does not trigger.
-                        Triggered = (Not (WindowLocation.Left = NewWindowLocation.Left)) Or (Not (WindowLocation.Top = NewWindowLocation.Top))
+                        Triggered = (WindowLocation.Left <> NewWindowLocation.Left) Or (WindowLocation.Top <> NewWindowLocation.Top)
 
                     Case Types.EventWindow.Event.ChangesSize
 
@@ -134,7 +134,7 @@ Public Class Engine
 
                         ' Only Width and Height are compared, so a move without resizing does not
                         ' trigger.
-                        Triggered = (Not (WindowLocation.Width = NewWindowLocation.Width)) Or (Not (WindowLocation.Height = NewWindowLocation.Height))
+                        Triggered = (WindowLocation.Width <> NewWindowLocation.Width) Or (WindowLocation.Height <> NewWindowLocation.Height)
 
                 End Select
             End If
@@ -143,7 +143,7 @@ Public Class Engine
                 Select Case Settings.EventProcess.WaitForItTo
                     Case Types.EventProcess.Event.Exit
 
-                        Triggered = (Settings.EventProcess.ProcessItem.Process.HasExited)
+                        Triggered = Settings.EventProcess.ProcessItem.Process.HasExited
 
                     Case Types.EventProcess.Event.GuiStopsResponding
 
@@ -158,8 +158,7 @@ Public Class Engine
                 Select Case Settings.EventTime.WaitFor
                     Case Types.EventTime.Event.ElapsedTime
 
-                        Dim TimeEventCompleted As DateTime = DateTime.Now
-                        Dim ElapsedTime As TimeSpan = TimeEventCompleted.Subtract(TimeEventStarted)
+                        Dim ElapsedTime As TimeSpan = DateTime.Now.Subtract(TimeEventStarted)
 
                         ' Matches the hour, minute and second parts exactly. A setting of 1:30:00
                         ' fires when elapsed time reads 01:30:00.x. The 400 ms sleep samples each
@@ -179,7 +178,7 @@ Public Class Engine
             Threading.Thread.Sleep(400)
         End While
 
-        If threadEventWindow IsNot Threading.Thread.CurrentThread Then Exit Sub
+        If EventThread IsNot Threading.Thread.CurrentThread Then Exit Sub
 
         ' If Enabled is still True, the loop ended because Triggered was set rather than because
         ' Stop was called.

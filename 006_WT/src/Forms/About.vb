@@ -41,9 +41,9 @@ Public Class About
     ''' <summary>
     ''' The information label works as the donation link.
     ''' </summary>
-    Private Sub labDonate_Click(ByVal sender As System.Object, _
-                                ByVal e As System.EventArgs) _
-                                Handles labInformation.Click
+    Private Sub labInformation_Click(ByVal sender As System.Object, _
+                                     ByVal e As System.EventArgs) _
+                                     Handles labInformation.Click
 
         VellaZa.Network.Common.LaunchBrowser(Common.Locations.Web.Donation, "")
     End Sub

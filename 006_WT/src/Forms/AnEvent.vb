@@ -22,7 +22,7 @@ Public Class AnEvent
         labTitle.Parent = Me.graTop
         labBody.Parent = Me.graTop
 
-        'Fill the cateogiers listview
+        'Fill the categories listview
         PopulateCategories()
 
         ' Add settings for window event
@@ -270,7 +270,7 @@ Public Class AnEvent
     End Sub
 
     Private Sub cboProcess_Process_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboProcess_Process.SelectedIndexChanged
-        Dim info As String, process As String, intImageIndex As Integer = 0, _p As WT.Types.ProcessItem
+        Dim info As String, company As String, intImageIndex As Integer = 0, Item As WT.Types.ProcessItem
 
         ' We are only interested if the user has actually done this!
         If UserFired = False Then Exit Sub
@@ -278,20 +278,20 @@ Public Class AnEvent
         ' Make sure something is actually selected!!
         If Me.cboProcess_Process.SelectedItem Is Nothing Then Exit Sub
 
-        ' Get the selected proess item
-        _p = Me.cboProcess_Process.SelectedItem
+        ' Get the selected process item
+        Item = Me.cboProcess_Process.SelectedItem
 
         ' Fill in some defaults
         info = "<no description>"
-        process = "<no company>"
+        company = "<no company>"
 
         ' Get icon
         Try
             ' Dummy retrieve large icon
-            iconCache.GetSelectedIcon(_p.Process.MainModule.FileName)
+            iconCache.GetSelectedIcon(Item.Process.MainModule.FileName)
 
             ' Get small icon
-            intImageIndex = iconCache.GetSelectedIcon(_p.Process.MainModule.FileName)
+            intImageIndex = iconCache.GetSelectedIcon(Item.Process.MainModule.FileName)
             ' MainModule can throw when access is denied. The icon is then cleared rather than
             ' left showing the previous process.
             Me.picProcess_Icon.Image = iconCache.ImageList.Images.Item(intImageIndex)
@@ -304,9 +304,9 @@ Public Class AnEvent
         Try
             ' Each lookup has its own Try, so a failure here keeps the default text for this field
             ' only.
-            If Not _p.Process.MainModule.FileVersionInfo.CompanyName Is Nothing Then
-                If _p.Process.MainModule.FileVersionInfo.CompanyName.Length > 0 Then
-                    process = _p.Process.MainModule.FileVersionInfo.CompanyName
+            If Not Item.Process.MainModule.FileVersionInfo.CompanyName Is Nothing Then
+                If Item.Process.MainModule.FileVersionInfo.CompanyName.Length > 0 Then
+                    company = Item.Process.MainModule.FileVersionInfo.CompanyName
                 End If
             End If
         Catch ex As Exception
@@ -314,16 +314,16 @@ Public Class AnEvent
 
         ' Get info
         Try
-            If Not _p.Process.MainModule.FileVersionInfo.FileDescription Is Nothing Then
-                If _p.Process.MainModule.FileVersionInfo.FileDescription.Length > 0 Then
-                    info = _p.Process.MainModule.FileVersionInfo.FileDescription
+            If Not Item.Process.MainModule.FileVersionInfo.FileDescription Is Nothing Then
+                If Item.Process.MainModule.FileVersionInfo.FileDescription.Length > 0 Then
+                    info = Item.Process.MainModule.FileVersionInfo.FileDescription
                 End If
             End If
         Catch ex As Exception
         End Try
 
         ' Set label
-        Me.labProcess_Information.Text = process & vbCrLf & info
+        Me.labProcess_Information.Text = company & vbCrLf & info
     End Sub
 
 #Region " Display & Populate "
@@ -361,7 +361,6 @@ Public Class AnEvent
     Private Sub PopulateProcesses()
         Dim _processes As Process() = System.Diagnostics.Process.GetProcesses
         Dim _process As Process
-        Dim _p As WT.Types.ProcessItem
 
         ' Clear everything
         Me.cboProcess_Process.Items.Clear()
@@ -372,8 +371,7 @@ Public Class AnEvent
                 ' not whenthen.exe, the process name of WT.
                 If _process.Modules.Count > 0 Then
                     If _process.MainModule.ModuleName.ToLower <> "whenthen.exe" Then
-                        _p = New WT.Types.ProcessItem(_process)
-                        Me.cboProcess_Process.Items.Add(_p)
+                        Me.cboProcess_Process.Items.Add(New WT.Types.ProcessItem(_process))
                     End If
                 End If
             Catch ex As Exception

@@ -15,8 +15,8 @@ Public Class WindowList
 
 #Region "Refresh Window List"
 	Private Sub cmdRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRefresh.Click
-		Dim man As New SystemIconManager(16, 16)
-		Me.lvwWindows.SmallImageList = man.ImageList
+		Dim Icons As New SystemIconManager(16, 16)
+		Me.lvwWindows.SmallImageList = Icons.ImageList
 		Me.lvwWindows.Items.Clear()
 		For Each theProcess As Process In Process.GetProcesses
 			' Only processes with a titled main window are listed, and this program's own main
@@ -27,7 +27,7 @@ Public Class WindowList
 				' MainModule throws for processes this one cannot inspect; such items are still
 				' listed, just without an icon.
 				Try
-					theListViewItem.ImageIndex = man.GetSelectedIcon(theProcess.MainModule.FileName)
+					theListViewItem.ImageIndex = Icons.GetSelectedIcon(theProcess.MainModule.FileName)
 				Catch ex As Exception
 					' Do nothing
 				End Try

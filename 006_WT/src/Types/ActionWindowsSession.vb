@@ -12,7 +12,6 @@ Public Class ActionWindowsSession
 	Public Force As Boolean = True
 	Public Function GetDescription() As String
 		Dim Description As String = ""
-		Dim theForce As String = ""
 		Select Case Action
 			Case Types.ActionWindowsSession.enumAction.LogOff
 				Description = "Log the current user out of this Windows session."
@@ -34,8 +33,7 @@ Public Class ActionWindowsSession
 		If Force Then
 			' Lower-cases the first letter to follow the prefix, e.g. "Restart the computer."
 			' becomes "Forcefully restart the computer.".
-			theForce = Description.Substring(0, 1).ToLower
-			Description = "Forcefully " & theForce & Description.Substring(1)
+			Description = "Forcefully " & Description.Substring(0, 1).ToLower & Description.Substring(1)
 		End If
 		Return Description
 	End Function
