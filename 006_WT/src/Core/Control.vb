@@ -64,17 +64,17 @@ Public Class Control
     Public Shared Function GetParentWindowClass(ByVal Handle As IntPtr) As String
         Dim p As IntPtr = Handle
         Dim pp As IntPtr
-        Dim parentText As String = ""
+        Dim parentClass As String = ""
         Do
             pp = VellaZa.Win32.User32.UnsafeNativeMethods.GetParent(p)
             If pp <> IntPtr.Zero Then
-                parentText = VellaZa.Win32.User32.ClassName(pp)
+                parentClass = VellaZa.Win32.User32.ClassName(pp)
             Else
-                parentText = VellaZa.Win32.User32.ClassName(p)
+                parentClass = VellaZa.Win32.User32.ClassName(p)
             End If
             p = pp
         Loop Until pp = IntPtr.Zero
-        Return parentText
+        Return parentClass
     End Function
 
     ''' <summary>
